@@ -1,0 +1,53 @@
+Partial Class TextoDescriptivo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuResultadoTruncatePeriodicNumber As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripSeparator
+    Friend WithEvents MenuNumero1TruncatePeriodicNumber As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripSeparator
+    Friend WithEvents MenuNumero2TruncatePeriodicNumber As ToolStripMenuItem
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents ToolStripMenuItem7 As ToolStripSeparator
+    Friend WithEvents CopyToFirstNumberToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CopyToOperatorNumberToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label12 As Label
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents BtnFormatoDecimales As Button
+    Friend WithEvents BtnSetToFirstNumber As Button
+    Friend WithEvents BtnSetToOperatorNumber As Button
+    Friend WithEvents BtnPasteNumero1 As Button
+    Friend WithEvents BtnPasteNumero2 As Button
+    Friend WithEvents ToolStripMenuItem8 As ToolStripSeparator
+    Friend WithEvents BtnResultadoRoundToInteger As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As ToolStripSeparator
+    Friend WithEvents BtnNumero1RoundToInteger As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As ToolStripSeparator
+    Friend WithEvents BtnNumero2RoundToInteger As ToolStripMenuItem
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents BtnRaizCuadrada As Button
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents BtnRaizAproximada As Button
+    Friend WithEvents PictureBox6 As PictureBox
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents BtnSeno As Button
+    Friend WithEvents BtnCoseno As Button
+    Friend WithEvents BtnTangente As Button
+    Friend WithEvents BtnFactorial As Button
+    Friend WithEvents BtnLogaritmo As Button
+    Friend WithEvents PictureBox8 As PictureBox
+    Friend WithEvents BtnSenoPelleno As Button
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents BtnBinarioANum As Button
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents BtnElevacionEspecial As Button
+    Friend WithEvents ToolStripMenuItem11 As ToolStripSeparator
+    Friend WithEvents CalculatePIToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Button1 As Button
+    Friend WithEvents BtnNumero1RoundToInfiniteDecimals As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem13 As ToolStripSeparator
+    Friend WithEvents BtnNumero2RoundToInfiniteDecimals As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class TextoDescriptivo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BtnResultadoRoundToInfiniteDecimals As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BtnNumero2ConstantPI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LargadaNumero3 As System.Windows.Forms.Label
+    Friend WithEvents MultiplicarAsimetria As System.Windows.Forms.Button
+    Friend WithEvents MenuNumero3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MilesPointViewNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MilesPointHiddenNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RoundToIntegerNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RoundToIncrementDecimalsNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents BtnSetTo3Number As System.Windows.Forms.Button
+    Friend WithEvents CopyToNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ConstantENumber1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConstantENumber2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConstantAureaNumber1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConstantAureaNumber2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BaseNumList As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DateOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnFechas As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearBox1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearBox2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearBox3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApplyCorrectFormat1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApplyCorrectFormat2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApplyCorrectFormat3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnDecToHex As System.Windows.Forms.Button
+    Friend WithEvents BtnHexToDec As System.Windows.Forms.Button
+    Friend WithEvents BtnOctToDec As System.Windows.Forms.Button
+    Friend WithEvents BtnDecToOct As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuNumber1ImportNumber2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuNumber1ImportNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuNumber2ImportNumber1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuNumber2ImportNumber3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem28 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,52 @@
+Partial Class TextoDescriptivo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Sumar As Button
+    Friend WithEvents Restar As Button
+    Friend WithEvents Multiplicar As Button
+    Friend WithEvents Dividir As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents BtnLimpiar As Button
+    Friend WithEvents BtnLimpiar2 As Button
+    Friend WithEvents LargadaNumero1 As Label
+    Friend WithEvents LargadaNumero2 As Label
+    Friend WithEvents BtnClear As Button
+    Friend WithEvents LargadaResultado As Label
+    Friend WithEvents BtnClearList As Button
+    Friend WithEvents Label4 As Label
+    Friend WithEvents BtnFactorialSumas As Button
+    Friend WithEvents BtnElevacionesPor As Button
+    Friend WithEvents BtnResiduoDivision As Button
+    Friend WithEvents BtnPI1 As Button
+    Friend WithEvents BtnPI2 As Button
+    Friend WithEvents ButtonPI2 As Button
+    Friend WithEvents Tiempo As Timer
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents BtnPorciento As Button
+    Friend WithEvents BtnMultiplyRepeat As Button
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents FirstNumberToolStripMenu As ToolStripMenuItem
+    Friend WithEvents MilesPointViewFirstNumber As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents MilesPointHiddenFirstNumber As ToolStripMenuItem
+    Friend WithEvents OperatorNumberToolStripMenu As ToolStripMenuItem
+    Friend WithEvents MilesPointViewOperatorNumber As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents MilesPointHiddenOperatorNumber As ToolStripMenuItem
+    Friend WithEvents ResultNumberToolStripMenu As ToolStripMenuItem
+    Friend WithEvents MilesPointViewResultNumber As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents MilesPointHiddenResultNumber As ToolStripMenuItem
+    Friend WithEvents GeneralOptionsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BtnViewTextList As Button
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents BtnBinario As Button
+    Friend WithEvents SimetricoLabel As Label
+    Friend WithEvents BtnVerTextoenHTML As Button
+    Friend WithEvents AboutMeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BtnDivisionNotacion As Button
+    Friend WithEvents ToolStripMenuItem4 As ToolStripSeparator
+End Class
