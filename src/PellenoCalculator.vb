@@ -1,6 +1,7 @@
 Imports System.Math
 Imports My_Calculator.PellenoStrings
 
+Namespace Pelleno
 Module PellenoCalculator
 
 #Region "Constantes de diná?mica y generales"
@@ -3592,3 +3593,4 @@ Module PellenoCalculator
 #End Region
 
 End Module
+End Namespace

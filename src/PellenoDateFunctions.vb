@@ -147,7 +147,7 @@ Module PellenoDateFunctions
     Dim A As String = "00"
 
     On Error Resume Next
-    A = Day(Fecha)
+    A = DateAndTime.Day(Fecha)
 
     Dia = A
   End Function
