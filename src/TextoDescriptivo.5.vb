@@ -626,7 +626,7 @@ Partial Public Class TextoDescriptivo
         ResMODLOGPow = MODLogPowReverso(SNumeroLog, SNumeroBase, SNumeroExponent, SMaxDecimals)
 
         Resultado.Text = ResMODLOGPow
-        Listado.Items.Add(FormatNumberViewMiles(ResMODLOGPow) & " = " & FormatNumberViewMiles(SNumeroLog) & " - (( 1 / " & FormatNumberViewMiles(SNumeroBase) & " ) ^ " & FormatNumberViewMiles(SNumeroExponent) & " )")
+        Listado.Items.Add(FormatNumberViewMiles(ResMODLOGPow) & " = " & FormatNumberViewMiles(SNumeroLog) & " - CInt(( 1 / " & FormatNumberViewMiles(SNumeroBase) & " ) ^ " & FormatNumberViewMiles(SNumeroExponent) & " )")
 
 
     End Sub
