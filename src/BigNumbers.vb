@@ -426,6 +426,7 @@ Module BigNumbers
             End If
         End If
         Resultado = FormulaSinPelleno
+        If AnguloNegative And IsNumber(Resultado) Then Resultado = StringGuion & Resultado
         Return Resultado
     End Function
     ''' <summary>
@@ -1598,7 +1599,7 @@ Module BigNumbers
         End If
         If IsMayor(Num2, StringDiez) Then Return Resultado
         Resultado = Num1
-        If IsMayor(Num2, StringCero) Then
+        If IsMayor(Numero2, StringCero) Then
             If IsNegative(Num1) And N2 = True Then
                 Dim Result As String = PellenoCalculator.FuncionYRoot(Numero1, Numero2, ReIterations, NumberDecimals)
                 If IsNegative(Result) Then

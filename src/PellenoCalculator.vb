@@ -2078,7 +2078,7 @@ Module PellenoCalculator
         Dim TempNumbers As String = Num1
         For i As Int32 = Uno To NumLen
             Dim Getnumbers As String = Microsoft.VisualBasic.Strings.Left(TempNumbers, Uno)
-            If Microsoft.VisualBasic.Strings.Asc(Getnumbers) >= CuatroOcho And Microsoft.VisualBasic.Strings.Asc(Getnumbers) <= 56 Then
+            If Microsoft.VisualBasic.Strings.Asc(Getnumbers) >= CuatroOcho And Microsoft.VisualBasic.Strings.Asc(Getnumbers) <= 55 Then
                 Result = True
             Else
                 Result = False

@@ -28,6 +28,8 @@ Public Class EngineTests
         Assert.Equal("4", BigNumbers.RaizY("16", "2", 32, 8))
         Assert.Equal("5", BigNumbers.PitagorasTeory("3", "4", "32", "8"))
         Assert.Equal("92", BigNumbers.MODLogPow("100", "2", "3", "32"))
+        Assert.Equal("16", BigNumbers.yRootFunction("8", "0,5", "32", "8"))
+        Assert.Equal("-16", BigNumbers.yRootFunction("8", "-0,5", "32", "8"))
     End Sub
 
     <Fact>
@@ -36,6 +38,8 @@ Public Class EngineTests
         Assert.Equal("-0,5", BigNumbers.Sin("-30", 32, 8))
         Assert.Equal("0,5", BigNumbers.Cos("60", 32, 8))
         Assert.Equal("1", BigNumbers.Tan("45", 32, 8))
+        Assert.Equal("0," & New String("6"c, 32), BigNumbers.SinPelleno("30", 32, 8))
+        Assert.Equal("-0," & New String("6"c, 32), BigNumbers.SinPelleno("-30", 32, 8))
     End Sub
 
     <Fact>
@@ -58,6 +62,8 @@ Public Class EngineTests
         Assert.Equal("255", BigNumbers.ConvertHexadecimalToInteger("FF", 8))
         Assert.Equal("100", BigNumbers.ConvertIntegerToOctal("64", 32))
         Assert.Equal("511", BigNumbers.ConvertOctalToInteger("777", 8))
+        Assert.True(BigNumbers.IsOctalNumber("17"))
+        Assert.False(BigNumbers.IsOctalNumber("18"))
         Assert.Equal("1010", BigNumbers.ConvertIntegerToBinary("10", 32))
         Assert.Equal("10", BigNumbers.ConvertBinaryToNumber("1010", 8))
     End Sub
