@@ -64,6 +64,27 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub NotANumberIsRefusedWithAMessageAndNoResult()
+        Dim Aviso As String = Nothing
+        Dim Cerrar As New Timer With {.Interval = 200}
+        AddHandler Cerrar.Tick, Sub()
+                                    Cerrar.Stop()
+                                    Dim M = Application.OpenForms.Cast(Of Form)().Last()
+                                    Aviso = M.Text
+                                    M.Close()
+                                End Sub
+        V.Ventana.Resultado.Text = "7"
+        Dim Lineas = V.Ventana.Listado.Items.Count
+        Cerrar.Start()
+        V.Ventana.Numero1.Text = "12a"
+        V.Ventana.Numero2.Text = "1"
+        V.Ventana.Sumar.PerformClick()
+        Assert.Equal("No Number 1", Aviso)
+        Assert.Equal("7", V.Ventana.Resultado.Text)
+        Assert.Equal(Lineas, V.Ventana.Listado.Items.Count)
+    End Sub
+
+    <Fact>
     Public Sub DivisionLabelTellsSymmetry()
         V.Pulsar("Dividir", "10", "4", "")
         Assert.Equal("Simetric", V.Ventana.SimetricoLabel.Text)
@@ -183,6 +204,21 @@ Public Class MainWindowTests
         Assert.Equal("- Is Periodic -> False - Is Binary -> False - Negative -> True - Integer Part -> 2 - Decimal Part -> 1", V.Ventana.LargadaNumero1.Text)
         Assert.Equal(Drawing.Color.Yellow, V.Ventana.LargadaNumero2.BackColor)
         Assert.Contains("Pelleno Power Calculator", V.Ventana.Text)
+    End Sub
+
+End Class
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub TheProgramStartsOnTheMainWindow()
+        Dim Tipo = GetType(TextoDescriptivo).Assembly.GetType("My_Calculator.My.MyApplication")
+        Dim Aplicacion = Activator.CreateInstance(Tipo, True)
+        Dim Protegido = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Tipo.GetMethod("OnCreateMainForm", Protegido).Invoke(Aplicacion, Nothing)
+        Using Principal = CType(Tipo.GetProperty("MainForm", Protegido).GetValue(Aplicacion), Form)
+            Assert.IsType(Of TextoDescriptivo)(Principal)
+        End Using
     End Sub
 
 End Class
