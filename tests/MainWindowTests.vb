@@ -66,16 +66,12 @@ Public Class MainWindowTests
     <Fact>
     Public Sub NotANumberIsRefusedWithAMessageAndNoResult()
         Dim Aviso As String = Nothing
-        Dim Cerrar As New Timer With {.Interval = 200}
-        AddHandler Cerrar.Tick, Sub()
-                                    Cerrar.Stop()
-                                    Dim M = Application.OpenForms.Cast(Of Form)().Last()
-                                    Aviso = M.Text
-                                    M.Close()
-                                End Sub
         V.Ventana.Resultado.Text = "7"
         Dim Lineas = V.Ventana.Listado.Items.Count
-        Cerrar.Start()
+        V.AlAbrirse(Of Form)(Sub(Mensaje)
+                                 Aviso = Mensaje.Text
+                                 Mensaje.Close()
+                             End Sub)
         V.Ventana.Numero1.Text = "12a"
         V.Ventana.Numero2.Text = "1"
         V.Ventana.Sumar.PerformClick()
@@ -179,14 +175,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub AboutShowsThePresentationWindowUntilClosed()
         Dim Visto As String = Nothing
-        Dim Cerrar As New Timer With {.Interval = 200}
-        AddHandler Cerrar.Tick, Sub()
-                                    Cerrar.Stop()
-                                    Dim P = Application.OpenForms.OfType(Of FormPresentacion)().Single()
-                                    Visto = P.LabelTitulo.Text
-                                    P.Aceptar.PerformClick()
-                                End Sub
-        Cerrar.Start()
+        V.AlAbrirse(Of FormPresentacion)(Sub(Presentacion)
+                                             Visto = Presentacion.LabelTitulo.Text
+                                             Presentacion.Aceptar.PerformClick()
+                                         End Sub)
         V.Menu("AboutMeToolStripMenuItem")
         Assert.Equal("Pelleno Power Calculator", Visto)
         Assert.Empty(Application.OpenForms.OfType(Of FormPresentacion)())

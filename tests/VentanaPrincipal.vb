@@ -42,6 +42,19 @@ Public Class VentanaPrincipal
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
+    ''' <summary>
+    ''' Runs Accion on the newest open window of the given type once the message loop of a modal
+    ''' window, opened right after this call, has started.
+    ''' </summary>
+    Public Sub AlAbrirse(Of T As Form)(Accion As Action(Of T))
+        Dim Espera As New Timer With {.Interval = 200}
+        AddHandler Espera.Tick, Sub()
+                                    Espera.Stop()
+                                    Accion(Application.OpenForms.OfType(Of T)().Last())
+                                End Sub
+        Espera.Start()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Ventana.Close()
         Ventana.Dispose()
