@@ -1,3 +1,6 @@
+' Windows Forms under Mono draws through libgdiplus, which two test classes on two threads at once crash.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' One main window for the tests of a class, opened as the program opens it (its Load shows the
 ''' presentation window first).
