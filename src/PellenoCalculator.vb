@@ -682,8 +682,8 @@ Module PellenoCalculator
 
 #Region "Funciones derivadas de la funcion principal de raiz cuadrada de potencias de n"
     ''' <summary>
-    ''' Returns Num1 / Num2 only for Num2 below 1, so 8 and 0,5 give 16. For any Num2 of 1 or more
-    ''' it returns "0".
+    ''' Returns the Num2-th root of Num1. For Num2 below 1 it returns Num1 / Num2, so 8 and 0,5 give 16;
+    ''' for Num2 of 1 or more it takes the root through RaizCuadrada with at least 8 decimals.
     ''' </summary>
     Public Function FuncionYRoot(ByVal Num1 As String, ByVal Num2 As String, Optional ByVal ReIterationsForDivision As Integer = 64, Optional ByVal NumberDecimals As Integer = 0) As String
         On Error Resume Next
@@ -693,6 +693,8 @@ Module PellenoCalculator
         Dim Resultado As String = StringCero
         If BigNumbers.IsMayor(StringUno, Num2) Then
             Resultado = BigNumbers.Divide(Num1, Num2, ReIterationsForDivision)
+        Else
+            Resultado = RaizCuadrada(Num1, Num2, ReIterationsForDivision, NumDecimals)
         End If
         Return Resultado
     End Function

@@ -34,6 +34,7 @@ Public Class MainWindowTests
     <InlineData("BtnMODLOGPow", "100", "2", "3", "92", "92 = 100 - CInt( 2 ^ 3 )")>
     <InlineData("ModLogPowReverse", "100", "2", "3", "100", "100 = 100 - CInt(( 1 / 2 ) ^ 3 )")>
     <InlineData("BtnRaizCuadrada", "8", "0,5", "", "16", "16 = 8 yRoot 0,5")>
+    <InlineData("BtnRaizCuadrada", "27", "3", "", "3", "3 = 27 yRoot 3")>
     <InlineData("BtnRaizAproximada", "16", "2", "", "4", "4 = 16 yRoot 2")>
     <InlineData("BtnTeoriaPitagoras", "3", "4", "", "5", "5 = RootSquare( (3^2 ) + (4^2 ) )")>
     <InlineData("BtnSeno", "30", "", "", "0,5", "0,5 = SIN 30")>
