@@ -78,35 +78,35 @@ Public Class FormFechas
     End Sub
 
     ''' <summary>
-    ''' CDate reads the built string in the current culture, so with a month-first format the
-    ''' leading "01" is taken as the month.
+    ''' DateSerial builds the first day of the same month one year away, whatever the culture's
+    ''' date order.
     ''' </summary>
     Private Sub PreviewYear1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreviewYear1ToolStripMenuItem.Click
         On Error Resume Next
         Dim Fe As DateTime = CalendarioFecha1.SelectionStart
         Dim NuevoAno As String = CInt(Ano(Fe)) - 1
-        CalendarioFecha1.SetDate(CDate("01/" & Mes(Fe) & "/" & NuevoAno))
+        CalendarioFecha1.SetDate(DateSerial(NuevoAno, Mes(Fe), 1))
     End Sub
 
     Private Sub NextYear1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NextYear1ToolStripMenuItem.Click
         On Error Resume Next
         Dim Fe As DateTime = CalendarioFecha1.SelectionStart
         Dim NuevoAno As String = CInt(Ano(Fe)) + 1
-        CalendarioFecha1.SetDate(CDate("01/" & Mes(Fe) & "/" & NuevoAno))
+        CalendarioFecha1.SetDate(DateSerial(NuevoAno, Mes(Fe), 1))
     End Sub
 
     Private Sub PreviewYear2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreviewYear2ToolStripMenuItem.Click
         On Error Resume Next
         Dim Fe As DateTime = CalendarioFecha2.SelectionStart
         Dim NuevoAno As String = CInt(Ano(Fe)) - 1
-        CalendarioFecha2.SetDate(CDate("01/" & Mes(Fe) & "/" & NuevoAno))
+        CalendarioFecha2.SetDate(DateSerial(NuevoAno, Mes(Fe), 1))
     End Sub
 
     Private Sub NextYear2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NextYear2ToolStripMenuItem.Click
         On Error Resume Next
         Dim Fe As DateTime = CalendarioFecha2.SelectionStart
         Dim NuevoAno As String = CInt(Ano(Fe)) + 1
-        CalendarioFecha2.SetDate(CDate("01/" & Mes(Fe) & "/" & NuevoAno))
+        CalendarioFecha2.SetDate(DateSerial(NuevoAno, Mes(Fe), 1))
     End Sub
 
 End Class

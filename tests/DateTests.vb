@@ -21,4 +21,20 @@ Public Class DateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NextYearKeepsTheMonthInAMonthFirstCulture()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Using Ventana As New FormFechas()
+                Ventana.Show()
+                Ventana.CalendarioFecha1.SetDate(New Date(2024, 5, 20))
+                Ventana.NextYear1ToolStripMenuItem.PerformClick()
+                Assert.Equal(New Date(2025, 5, 1), Ventana.CalendarioFecha1.SelectionStart)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
 End Class
