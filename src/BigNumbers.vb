@@ -219,7 +219,7 @@ Module BigNumbers
         Return Resultado
     End Function
     Public Function GetConstantePI() As String
-        On Error Resume Next : Dim Resultado As String = Sumar(Sumar(Sumar(StringUno, "0,5"), Divide(StringUno, StringTres, 128)), Divide(StringUno, StringCuatro, 128))
+        On Error Resume Next : Dim Resultado As String = ConstantePI
         Return Resultado
     End Function
     'Funcion que devuelve si un Numero Real es un numero decimal fraccionada 'Ok
@@ -336,7 +336,7 @@ Module BigNumbers
     'Funcion que convierte un Numero Binario a Numero sin Formato 'Ok
     Public Function ConvertBinaryToNumber(ByVal Num1 As String, Optional ReIterations As Integer = 128) As String
         ' Input that is not binary returns Nothing.
-        Dim Resultado As String = Nothing : If PellenoCalculator.IsBinary(Num1) Then Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.CBinaryToString(Num1, 128)) Else Exit Function
+        Dim Resultado As String = Nothing : If PellenoCalculator.IsBinary(Num1) Then Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.CBinaryToString(Num1, ReIterations)) Else Exit Function
         Return Resultado
     End Function
     'Funcion que devuelve si un Numero es Factorial 'Ok
@@ -459,7 +459,7 @@ Module BigNumbers
         Return Resultado
     End Function
     ''' <summary>
-    ''' Adds 90 to the angle and then walks the same bands as Sec, with the same clamps on
+    ''' Adds 270 to the angle and then walks the same bands as Sec, with the same clamps on
     ''' Reiterations and MaxLengthDecimals.
     ''' </summary>
     Public Function CoSec(ByVal Angulo As String, Optional Reiterations As Integer = 32, Optional MaxLengthDecimals As Integer = 8) As String
@@ -467,8 +467,8 @@ Module BigNumbers
         If Not Reiterations > 32 Then Reiterations = 32
         If Not MaxLengthDecimals > 8 Then MaxLengthDecimals = 8
         If Not MaxLengthDecimals < Reiterations Then Reiterations = 32 : MaxLengthDecimals = 8
-        Angulo = Sumar(Angulo, "90")
-        ' Only one 360 is removed, so an input above 630 still exceeds 360 after the shift,
+        Angulo = Sumar(Angulo, "270")
+        ' Only one 360 is removed, so an input above 450 still exceeds 360 after the shift,
         ' matches no band and returns "0".
         If IsMayor(Angulo, "360") Or IsEqualCero(Angulo) Then Angulo = Restar(Angulo, "360")
         Dim Divisor As String = StringDiez
@@ -547,11 +547,10 @@ Module BigNumbers
             Dim ResultSum As String = Divide(RaizSuma, Divisor, Reiterations + Ocho) : If IsNegative(ResultSum) Then ResultSum = Right(ResultSum, Len(ResultSum) - 1)
             Resultado = ResultSum
         ElseIf IsEqualNumber(Angulo, "270") Then
-            Resultado = StringUno
+            Resultado = StringCero
         ElseIf IsMayor(Angulo, "270") And IsMayor("315", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "22,5", 32)
-            ' As in Sec, this band alone divides sqrt(200) by 22,5 instead of 45.
+            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar(Angulo, "315") : Angulo = Restar("45", Angulo)
             Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
@@ -636,7 +635,7 @@ Module BigNumbers
     ''' <summary>
     ''' Splits 0 to 360 degrees into bands. Each band rescales the angle by sqrt(200) / 45, squares
     ''' it, and returns sqrt(100 + square) / 10 with the sign of that band. CoSec repeats the same
-    ''' bands after shifting the angle by 90, so a change to a band here has to be repeated there.
+    ''' bands after shifting the angle by 270, so a change to a band here has to be repeated there.
     ''' </summary>
     Public Function Sec(ByVal Angulo As String, Optional Reiterations As Integer = 32, Optional MaxLengthDecimals As Integer = Ocho) As String
         Dim Resultado As String = StringCero : On Error Resume Next
@@ -735,12 +734,11 @@ Module BigNumbers
             If IsNegative(Resultado2) Then Resultado2 = Right(Resultado2, Len(Resultado2) - 1)
             Resultado = Resultado2
         ElseIf IsEqualNumber(Angulo, "270") Then
-            Resultado = StringUno
+            Resultado = StringCero
         ElseIf IsMayor(Angulo, "270") And IsMayor("315", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "22,5", 32)
-            ' This band alone scales by sqrt(200) / 22,5, twice the factor of the others; 300 maps
-            ' to 45 - (300 - 315) = 60.
+            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            ' 300 maps to 45 - (300 - 315) = 60.
             Angulo = Restar(Angulo, "315") : Angulo = Restar("45", Angulo)
             Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
@@ -922,7 +920,7 @@ Module BigNumbers
         If Not MaxLengthDecimals > 8 Then MaxLengthDecimals = 8
 
         Dim AnguloNegative As Boolean = False
-        If IsNegativeAndNumber(Angulo) Then Angulo = Right(Angulo, Len(Angulo) - 1) : AnguloNegative = True
+        If IsNegativeAndNumber(Angulo) Then Angulo = Right(Angulo, Len(Angulo) - 1)
         If IsMayor(Angulo, "360") Then
             Resultado = StringCero
         Else
@@ -938,7 +936,7 @@ Module BigNumbers
                 End If
                 Cosseno = Sin(Angulo, Reiterations, MaxLengthDecimals)
             End If
-            ' The input sign is applied to the result by the same rule as in Sin.
+            ' Cosine is even, so the input sign is dropped and only the sign of Cosseno counts.
             If AnguloNegative = False And IsNegativeAndNumber(Cosseno) = False Then
                 Resultado = StringsFormatNumber(Cosseno)
             ElseIf AnguloNegative = True And IsNegativeAndNumber(Cosseno) = False Then
@@ -1447,9 +1445,10 @@ Module BigNumbers
         Return Resultado
     End Function
     ''' <summary>
-    ''' Signs are removed from both operands, so PellenoCalculator.ElevarAPotencia sees magnitudes only,
-    ''' and the minus of the result is rebuilt from the two flags. A zero base or text that is not a
-    ''' number returns "0".
+    ''' Signs are removed from both operands, so PellenoCalculator.ElevarAPotencia sees magnitudes only.
+    ''' A negative base keeps its minus unless the exponent is an even integer, and a negative exponent
+    ''' gives the reciprocal. A zero exponent returns "1"; a zero base or text that is not a number
+    ''' returns "0".
     ''' </summary>
     Public Function ElevarPotencia(ByVal Num1 As String, ByVal Num2 As String, Optional ByVal Reiterations As Integer = 128, Optional ByVal LenDecimals As Integer = 16) As String
         Dim Resultado As String = StringCero : On Error Resume Next
@@ -1466,35 +1465,36 @@ Module BigNumbers
         Else
             Num2 = Right(Num2, Len(Num2) - 1) : NumIsNegative = True
         End If
+        If NumNegative And PellenoCalculator.IsParNumber(Num2) And Not PellenoCalculator.IsIrracional(Num2) Then NumNegative = False
         If Not PellenoCalculator.IsMayor(Num2, StringCero) Then
-            Resultado = StringCero
+            Resultado = StringUno
         Else
             ' A base of magnitude 1 and, below, an exponent of 1 return without calling
             ' PellenoCalculator.ElevarAPotencia; the sign rule still applies to them.
             If NumNegative = True And NumIsNegative = False Then
                 If IsEqualNumber(Num1, StringUno) Then Resultado = StringGuion & Num1 : Return Resultado
             ElseIf NumNegative = False And NumIsNegative = True Then
-                If IsEqualNumber(Num1, StringUno) Then Resultado = StringGuion & Num1 : Return Resultado
-            ElseIf NumNegative = True And NumIsNegative = True Then
                 If IsEqualNumber(Num1, StringUno) Then Resultado = Num1 : Return Resultado
+            ElseIf NumNegative = True And NumIsNegative = True Then
+                If IsEqualNumber(Num1, StringUno) Then Resultado = StringGuion & Num1 : Return Resultado
             ElseIf NumNegative = False And NumIsNegative = False Then
                 If IsEqualNumber(Num1, StringUno) Then Resultado = Num1 : Return Resultado
             End If
             If NumNegative = True And NumIsNegative = False Then
                 If IsEqualNumber(Num2, StringUno) Then Resultado = StringGuion & Num1 : Return Resultado
             ElseIf NumNegative = False And NumIsNegative = True Then
-                If IsEqualNumber(Num2, StringUno) Then Resultado = StringGuion & Num1 : Return Resultado
+                If IsEqualNumber(Num2, StringUno) Then Resultado = Divide(StringUno, Num1, Reiterations) : Return Resultado
             ElseIf NumNegative = True And NumIsNegative = True Then
-                If IsEqualNumber(Num2, StringUno) Then Resultado = Num1 : Return Resultado
+                If IsEqualNumber(Num2, StringUno) Then Resultado = StringGuion & Divide(StringUno, Num1, Reiterations) : Return Resultado
             ElseIf NumNegative = False And NumIsNegative = False Then
                 If IsEqualNumber(Num2, StringUno) Then Resultado = Num1 : Return Resultado
             End If
             If NumNegative = True And NumIsNegative = True Then
-                Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals))
+                Resultado = PellenoStrings.StringsFormatCeros(StringGuion & Divide(StringUno, PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals), Reiterations))
             ElseIf NumNegative = True And NumIsNegative = False Then
                 Resultado = PellenoStrings.StringsFormatCeros(StringGuion & PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals))
             ElseIf NumNegative = False And NumIsNegative = True Then
-                Resultado = PellenoStrings.StringsFormatCeros(StringGuion & PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals))
+                Resultado = PellenoStrings.StringsFormatCeros(Divide(StringUno, PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals), Reiterations))
             Else
                 Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.ElevarAPotencia(Num1, Num2, Reiterations, LenDecimals))
             End If
@@ -1760,7 +1760,7 @@ Module BigNumbers
         'Resta +- -5 - 3 <> -3 - 3 
         If PellenoCalculator.IsNegative(N1) And PellenoCalculator.IsNegative(N2) Then
             If PellenoCalculator.IsMayor(N1, N2) Then
-                Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.Suma(Right(N1, Len(N1) - 1), Right(N2, Len(N2) - 1)))
+                Resultado = PellenoStrings.StringsFormatCeros(PellenoCalculator.Resta(Right(N1, Len(N1) - 1), Right(N2, Len(N2) - 1)))
                 If Not PellenoCalculator.IsNegative(Resultado) Then Resultado = StringGuion & Resultado Else Resultado = Right(Resultado, Len(Resultado) - 1)
             Else
                 Dim NumNegative As String = Right(N1, Len(N1) - 1)

@@ -178,19 +178,19 @@ Module PellenoCalculator
 
     Public Function Sin(ByVal Opposite As String, ByVal Hipotenuse As String, Optional ByVal Reiterations As Integer = 8) As String
         Dim Sinus As String = "0"
-        Sinus = BigNumbers.RaizCuadrada(BigNumbers.Sumar(BigNumbers.Multiplicar(Opposite, Opposite), BigNumbers.Multiplicar(Hipotenuse, Hipotenuse)), Reiterations)
+        Sinus = BigNumbers.Divide(Opposite, Hipotenuse, Reiterations)
         Return Sinus
     End Function
 
     Public Function Cos(ByVal Adjacent As String, ByVal Hipotenuse As String, Optional ByVal Reiterations As Integer = 8) As String
         Dim Cosinus As String = "0"
-        Cosinus = BigNumbers.RaizCuadrada(BigNumbers.Sumar(BigNumbers.Multiplicar(Adjacent, Adjacent), BigNumbers.Multiplicar(Hipotenuse, Hipotenuse)), Reiterations)
+        Cosinus = BigNumbers.Divide(Adjacent, Hipotenuse, Reiterations)
         Return Cosinus
     End Function
 
     Public Function Tan(ByVal Opposite As String, ByVal Adjacent As String, Optional ByVal Reiterations As Integer = 8) As String
         Dim Tangent As String = "0"
-        Tangent = BigNumbers.RaizCuadrada(BigNumbers.Sumar(BigNumbers.Multiplicar(Opposite, Opposite), BigNumbers.Multiplicar(Adjacent, Adjacent)), Reiterations)
+        Tangent = BigNumbers.Divide(Opposite, Adjacent, Reiterations)
         Return Tangent
     End Function
 
@@ -558,13 +558,13 @@ Module PellenoCalculator
         Dim NumCentral As String = StringsLeft(Num) & StringComa & StringsToFivesToRight(StringCinco, Len(StringsRight(Num)) + Uno)
         If NumNegative = True Then
             If IsMayor(Num, NumCentral) Then
-                Result = StringGuion & Suma(StringsLeft(Num), StringUno)
+                Result = StringGuion & SumaIntegers(StringsLeft(Num), StringUno)
             Else
                 Result = StringGuion & StringsLeft(Num)
             End If
         Else
             If IsMayor(Num, NumCentral) Then
-                Result = Suma(StringsLeft(Num), StringUno)
+                Result = SumaIntegers(StringsLeft(Num), StringUno)
             Else
                 Result = StringsLeft(Num)
             End If
@@ -1178,7 +1178,7 @@ Module PellenoCalculator
 
         If BigNumbers.IsReal(Num2) = True Then
             If IsMayor(Num2, StringUno) = False Then
-                NumResult = BigNumbers.Multiplicar(Num1, Num2)
+                NumResult = BigNumbers.RaizY(Num1, BigNumbers.Divide(StringUno, Num2, Reiterations), Reiterations, LenDecimals)
             Else
                 IntElevation = StringsLeft(Num2)
                 If BigNumbers.IsMayor(IntElevation, StringCero) = True Then
@@ -1215,8 +1215,10 @@ Module PellenoCalculator
             If Err.Number <> Cero Then
                 Return NumResult
             End If
-            If IntElevation <= Uno Then
+            If IntElevation = Cero Then
                 NumResult = CStr(Uno)
+            ElseIf IntElevation < Cero Then
+                NumResult = BigNumbers.Divide(StringUno, ElevarAPotencia(Num1, CStr(-IntElevation), Reiterations, LenDecimals), Reiterations)
             Else
                 For iLen = Uno To IntElevation - Uno
                     NumMul = BigNumbers.Multiplicar(NumBase, NumMul)
@@ -1253,7 +1255,7 @@ Module PellenoCalculator
         For i = Uno To NumBaseMask
             Dim iGet As String = Microsoft.VisualBasic.Strings.Right(NumMaskSwitch, 1)
             If CInt(iGet) = Uno Then
-                iResult = Suma(iResult, NumExpBits)
+                iResult = SumaIntegers(iResult, NumExpBits)
             Else
             End If
             NumExpBits = BigNumbers.Multiplicar(NumExpBits, StringDos)
@@ -3089,7 +3091,7 @@ Module PellenoCalculator
                 End If
             End If
 
-            TempNum1 = NumTemp1
+            If NumLen1 >= NumLen2 Then TempNum1 = NumTemp1 Else TempNum1 = NumTemp2
         Next
 
         ' Starting from "0" makes even a single row pass through SumaIntegers.
@@ -3106,7 +3108,7 @@ Module PellenoCalculator
     ''' <summary>
     ''' Long division by repeated subtraction, with quotient digits counted so the comma can be
     ''' placed. NumDecimals is raised to at least 2. Callers pass both operands left-padded to the
-    ''' same width.
+    ''' same width. A zero divisor returns Nothing.
     ''' </summary>
     Public Function DivideIntegers(ByVal Num1 As String, ByVal Num2 As String, Optional ByVal NumDecimals As Integer = 2) As String
         Dim Result As String = Nothing
@@ -3121,6 +3123,7 @@ Module PellenoCalculator
         Dim NumControlScape As Boolean = False
 
         If NumDecimals < Dos Then NumDecimals = Dos
+        If IsEqualCero(Num2) Then Return Result
 
         ' Runs until the quotient holds more than NumDecimals digits past the NumPart integer
         ' digits.

@@ -19,7 +19,7 @@ Module PellenoModule
     Public Const Parte7 = 7
 
 	Public Function ConstPI() As Double
-        Return 3.15
+        Return Math.PI
     End Function
 
     Public Function ConstPIBy7PlusPart() As Double

@@ -170,9 +170,13 @@ Partial Public Class TextoDescriptivo
             Exit Sub
         End If
 
-        ' Either operand zero gives "0" and exits before Divide, so Divide never receives a zero
-        ' divisor. This history line shows the operands as typed, without thousands grouping.
-        If BigNumbers.IsEqualCero(Numero1str) = True Or BigNumbers.IsEqualCero(Numero2str) = True Then
+        ' A zero divisor is refused like a bad entry, and a zero dividend gives "0", both before
+        ' Divide. This history line shows the operands as typed, without thousands grouping.
+        If BigNumbers.IsEqualCero(Numero2str) = True Then
+            MsgBox("Not a Number 2", MsgBoxStyle.Exclamation, "No Number 2")
+            Exit Sub
+        End If
+        If BigNumbers.IsEqualCero(Numero1str) = True Then
             ResultadoStr = "0"
             Resultado.Text = ResultadoStr
 
@@ -401,8 +405,13 @@ Partial Public Class TextoDescriptivo
             End If
         End If
 
-        ' A zero operand or two equal operands give "0" without calling MODDivision.
-        If BigNumbers.IsEqualCero(Numero1str) = True Or BigNumbers.IsEqualCero(Numero2str) = True Or BigNumbers.IsEqualNumber(Numero1str, Numero2str) = True Then
+        ' A zero divisor is refused like a bad entry. A zero dividend or two equal operands give
+        ' "0" without calling MODDivision.
+        If BigNumbers.IsEqualCero(Numero2str) = True Then
+            MsgBox("Not a Number 2", MsgBoxStyle.Exclamation, "No Number 2")
+            Exit Sub
+        End If
+        If BigNumbers.IsEqualCero(Numero1str) = True Or BigNumbers.IsEqualNumber(Numero1str, Numero2str) = True Then
             ResultadoStr = "0"
 
             Resultado.Text = ResultadoStr

@@ -37,7 +37,7 @@ Partial Public Class TextoDescriptivo
         ' Zero is answered here without calling the converter.
         If BigNumbers.IsEqualCero(Numero) = True Then
             Me.Resultado.Text = "0"
-            Listado.Items.Add("0" & " = " & BigNumbers.FormatNumberViewMiles(Numero) & " in Binary")
+            Listado.Items.Add("0" & " = " & BigNumbers.FormatNumberViewMiles(Numero) & " in Hexadecimal")
         Else
             Resultado = BigNumbers.ConvertIntegerToHexadecimal(Numero, LenghtDecimals)
             ' VB compares a String with Nothing as an empty string, so an empty conversion result
@@ -105,7 +105,7 @@ Partial Public Class TextoDescriptivo
 
         If BigNumbers.IsEqualCero(Numero) = True Then
             Me.Resultado.Text = "0"
-            Listado.Items.Add("0" & " = " & BigNumbers.FormatNumberViewMiles(Numero) & " in Binary")
+            Listado.Items.Add("0" & " = " & BigNumbers.FormatNumberViewMiles(Numero) & " in Octal")
         Else
             Resultado = BigNumbers.ConvertIntegerToOctal(Numero, LenghtDecimals)
             If Resultado <> Nothing Then

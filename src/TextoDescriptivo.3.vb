@@ -231,7 +231,7 @@ Partial Public Class TextoDescriptivo
         ' earlier for the first two labels. It only runs when both texts passed the number check.
         If NoNumberOkNumero1 = False And NoNumberOkNumero2 = False Then
             If BigNumbers.IsNegative(Numero1.Text) And BigNumbers.IsNegative(Numero2.Text) Then
-                If BigNumbers.IsMayor(Strings.Right(Numero1.Text, Len(Numero1.Text) - 1), Strings.Right(Numero2.Text, Len(Numero2.Text) - 1)) = False Then
+                If BigNumbers.IsMayor(Strings.Right(Numero2.Text, Len(Numero2.Text) - 1), Strings.Right(Numero1.Text, Len(Numero1.Text) - 1)) = False Then
                     LargadaNumero1.BackColor = Color.Orange
                     LargadaNumero2.BackColor = Color.Orange
                 Else
@@ -440,7 +440,7 @@ Partial Public Class TextoDescriptivo
     Private Sub BtnVerTextoenHTML_Click(sender As Object, e As EventArgs) Handles BtnVerTextoenHTML.Click
         On Error Resume Next
 
-        Dim Vari As String = "<ul style=" & Chr(34) & "list-style-type: circle; backcolor: gray; color: withe;" & Chr(34) & " >" & vbCrLf
+        Dim Vari As String = "<ul style=" & Chr(34) & "list-style-type: circle; background-color: gray; color: white;" & Chr(34) & " >" & vbCrLf
         Dim Valor As Integer = 0
         ' The items are wrapped in one list element. As with the plain-text view, an empty history
         ' opens nothing.
@@ -461,10 +461,10 @@ Partial Public Class TextoDescriptivo
 
         'Abrimos el formulario del Presentación como un formulario modal de Visual Basic
         Dim PresentacionDescriptivo As New FormPresentacion
-        ' ShowDialog blocks until the form is dismissed, so Close runs only after the user has
+        ' ShowDialog blocks until the form is dismissed, so Dispose runs only after the user has
         ' left it.
         PresentacionDescriptivo.ShowDialog()
-        PresentacionDescriptivo.Close()
+        PresentacionDescriptivo.Dispose()
 
     End Sub
 
@@ -578,7 +578,7 @@ Partial Public Class TextoDescriptivo
             ' Nothing changes when the requested length is zero or larger than the number of
             ' decimals Resultado already has. For example, with 5 decimals a length of 3 goes
             ' ahead and a length of 6 exits.
-            If (BigNumbers.IsEqualCero([Long])) Or (BigNumbers.GetNumberDecimals(Numero) < CInt([Long])) Then Exit Sub
+            If (BigNumbers.IsEqualCero([Long])) Or (BigNumbers.IsMayor([Long], CStr(BigNumbers.GetNumberDecimals(Numero)))) Then Exit Sub
             Cadena = StringsFormatCeros(BigNumbers.FormatNumberDecimalsLenght(Numero, [Long]))
             Listado.Items.Add(Cadena & " = Retail " & [Long] & " Digits Decimals of The Number " & Numero)
             Resultado.Text = Cadena
@@ -586,6 +586,7 @@ Partial Public Class TextoDescriptivo
     End Sub
 
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
+        On Error Resume Next
         Clipboard.SetText(Resultado.Text)
     End Sub
 

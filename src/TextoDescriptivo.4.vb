@@ -475,15 +475,15 @@ Partial Public Class TextoDescriptivo
 
         Dim Num As String = Numero2.Text
 
-        ' IsIrracional and RoundToInfiniteDecimals are given the digits after a leading minus
-        ' sign. Text that fails IsIrracional is written back unchanged.
+        ' IsIrracional is given the digits after a leading minus sign, and RoundToInfiniteDecimals
+        ' the signed text. Text that fails IsIrracional is written back unchanged.
         If IsNegative(Num) = False Then
             If IsIrracional(Numero2.Text) Then
                 Num = RoundToInfiniteDecimals(Numero2.Text)
             End If
         Else
             If IsIrracional(Microsoft.VisualBasic.Right(Numero2.Text, Len(Numero2.Text) - 1)) Then
-                Num = RoundToInfiniteDecimals(Microsoft.VisualBasic.Right(Numero2.Text, Len(Numero2.Text) - 1))
+                Num = RoundToInfiniteDecimals(Numero2.Text)
             End If
         End If
 
@@ -502,7 +502,7 @@ Partial Public Class TextoDescriptivo
         If IsNegative(Num) = False Then
             If IsIrracional(Numero1.Text) Then Num = RoundToInfiniteDecimals(Numero1.Text)
         Else
-            If IsIrracional(Microsoft.VisualBasic.Right(Numero1.Text, Len(Numero1.Text) - 1)) Then Num = RoundToInfiniteDecimals(Microsoft.VisualBasic.Right(Numero1.Text, Len(Numero1.Text) - 1))
+            If IsIrracional(Microsoft.VisualBasic.Right(Numero1.Text, Len(Numero1.Text) - 1)) Then Num = RoundToInfiniteDecimals(Numero1.Text)
         End If
         Numero1.Text = Num
     End Sub
@@ -594,7 +594,7 @@ Partial Public Class TextoDescriptivo
             End If
         Else
             If IsIrracional(Microsoft.VisualBasic.Right(Numero3.Text, Len(Numero3.Text) - 1)) = True Then
-                Num = RoundToInfiniteDecimals(Microsoft.VisualBasic.Right(Numero3.Text, Len(Numero3.Text) - 1))
+                Num = RoundToInfiniteDecimals(Numero3.Text)
             End If
         End If
 

@@ -41,7 +41,7 @@ Partial Public Class TextoDescriptivo
         ' Zero is answered directly, so ConvertIntegerToHexadecimal is never called with zero.
         If IsEqualCero(SNumero1) = True Then
             Resultado.Text = "0"
-            Listado.Items.Add("0 = " & FormatNumberViewMiles(SNumero1) & " in Binary")
+            Listado.Items.Add("0 = " & FormatNumberViewMiles(SNumero1) & " in Hexadecimal")
             Exit Sub
         End If
 
@@ -116,7 +116,7 @@ Partial Public Class TextoDescriptivo
         ' Zero is answered directly, so ConvertIntegerToOctal is never called with zero.
         If IsEqualCero(SNumero1) = True Then
             Resultado.Text = "0"
-            Listado.Items.Add("0 = " & FormatNumberViewMiles(SNumero1) & " in Binary")
+            Listado.Items.Add("0 = " & FormatNumberViewMiles(SNumero1) & " in Octal")
             Exit Sub
         End If
 

@@ -30,6 +30,23 @@ Public Class EngineTests
         Assert.Equal("92", BigNumbers.MODLogPow("100", "2", "3", "32"))
         Assert.Equal("16", BigNumbers.yRootFunction("8", "0,5", "32", "8"))
         Assert.Equal("-16", BigNumbers.yRootFunction("8", "-0,5", "32", "8"))
+        Assert.Equal("5", Pelleno.PellenoCalculator.ElevarAPotencia("5", "1", 32, 16))
+        Assert.Equal("0,25", Pelleno.PellenoCalculator.ElevarAPotencia("2", "-2", 32, 16))
+    End Sub
+
+    <Fact>
+    Public Sub RightTriangleRatios()
+        Assert.Equal("0,6", Pelleno.PellenoCalculator.Sin("3", "5"))
+        Assert.Equal("0,8", Pelleno.PellenoCalculator.Cos("4", "5"))
+        Assert.Equal("0,75", Pelleno.PellenoCalculator.Tan("3", "4"))
+    End Sub
+
+    <Fact>
+    Public Sub IntegerRoutinesTakeEitherOrderAndAZeroDivisor()
+        Assert.Equal("1200", Pelleno.PellenoCalculator.MultiplicaIntegers("12", "100"))
+        Dim Division = Threading.Tasks.Task.Run(Function() Pelleno.PellenoCalculator.DivideIntegers("5", "0"))
+        Assert.True(Division.Wait(5000))
+        Assert.Null(Division.Result)
     End Sub
 
     <Fact>

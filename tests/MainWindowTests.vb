@@ -28,6 +28,10 @@ Public Class MainWindowTests
     <InlineData("MultiplicarAsimetria", "2,5", "4", "1", "9", "9 = ( CInt(2,5) · 4 ) +  1")>
     <InlineData("BtnDivisionNotacion", "1", "8", "", "0,125E-1", "0,125E-1 = 1 / 8")>
     <InlineData("BtnElevacionesPor", "2", "10", "", "1024", "1.024 = 2 ^ 10")>
+    <InlineData("BtnElevacionesPor", "5", "0", "", "1", "1 = 5 ^ 0")>
+    <InlineData("BtnElevacionesPor", "-2", "2", "", "4", "4 = -2 ^ 2")>
+    <InlineData("BtnElevacionesPor", "2", "-1", "", "0,5", "0,5 = 2 ^ -1")>
+    <InlineData("BtnElevacionesPor", "9", "0,5", "", "3", "3 = 9 ^ 0,5")>
     <InlineData("ReversePowSimetric", "2", "3", "", "0,125", "0,125 = ( 1 / 2) ^ 3")>
     <InlineData("BtnElevacionesPorAsimetrico", "2", "3", "1", "9", "9 = CInt( 2 ^ 3 ) +  1")>
     <InlineData("ReversePowAsimetric", "2", "3", "1", "1", "1 = CInt(( 1 / 2) ^ 3 ) +  1")>
@@ -39,10 +43,12 @@ Public Class MainWindowTests
     <InlineData("BtnTeoriaPitagoras", "3", "4", "", "5", "5 = RootSquare( (3^2 ) + (4^2 ) )")>
     <InlineData("BtnSeno", "30", "", "", "0,5", "0,5 = SIN 30")>
     <InlineData("BtnCoseno", "60", "", "", "0,5", "0,5 = COS 60")>
+    <InlineData("BtnCoseno", "-60", "", "", "0,5", "0,5 = COS -60")>
     <InlineData("BtnTangente", "45", "", "", "1", "1 = TAN 45")>
     <InlineData("BtnSenoPelleno", "30", "", "", "0,66666666666666666666666666666666", "0,66666666666666666666666666666666 = SIN 30")>
     <InlineData("BtnSecante", "0", "", "", "1", "1 = SEC 0")>
-    <InlineData("BtnCosecante", "90", "", "", "-1", "-1 = COSEC 90")>
+    <InlineData("BtnSecante", "300", "", "", "2,134374745", "2,134374745 = SEC 300")>
+    <InlineData("BtnCosecante", "90", "", "", "1", "1 = COSEC 90")>
     <InlineData("BtnCotangente", "30", "", "", "1", "1 = COTAN 30")>
     <InlineData("BtnLogaritmo", "81", "3", "", "4", "4 = 81 LOG 3")>
     <InlineData("BtnFactorial", "10", "", "", "3628800", "3.628.800 = 10!")>
@@ -64,8 +70,11 @@ Public Class MainWindowTests
         Assert.Equal({Resultado, Linea}, V.Pulsar(Boton, Numero1, Numero2, Numero3))
     End Sub
 
-    <Fact>
-    Public Sub NotANumberIsRefusedWithAMessageAndNoResult()
+    <Theory>
+    <InlineData("Sumar", "12a", "1", "No Number 1")>
+    <InlineData("Dividir", "5", "0", "No Number 2")>
+    <InlineData("BtnResiduoDivision", "5", "0", "No Number 2")>
+    Public Sub NotANumberIsRefusedWithAMessageAndNoResult(Boton As String, Numero1 As String, Numero2 As String, Titulo As String)
         Dim Aviso As String = Nothing
         V.Ventana.Resultado.Text = "7"
         Dim Lineas = V.Ventana.Listado.Items.Count
@@ -73,10 +82,10 @@ Public Class MainWindowTests
                                  Aviso = Mensaje.Text
                                  Mensaje.Close()
                              End Sub)
-        V.Ventana.Numero1.Text = "12a"
-        V.Ventana.Numero2.Text = "1"
-        V.Ventana.Sumar.PerformClick()
-        Assert.Equal("No Number 1", Aviso)
+        V.Ventana.Numero1.Text = Numero1
+        V.Ventana.Numero2.Text = Numero2
+        V.Miembro(Of Button)(Boton).PerformClick()
+        Assert.Equal(Titulo, Aviso)
         Assert.Equal("7", V.Ventana.Resultado.Text)
         Assert.Equal(Lineas, V.Ventana.Listado.Items.Count)
     End Sub
@@ -108,6 +117,9 @@ Public Class MainWindowTests
     <InlineData("MilesPointHiddenOperatorNumber", "Numero2", "1.234.567", "Numero2", "1234567")>
     <InlineData("BtnResultadoRoundToInteger", "Resultado", "2,6", "Resultado", "3")>
     <InlineData("BtnNumero1RoundToInfiniteDecimals", "Numero1", "2,46", "Numero1", "2,47")>
+    <InlineData("BtnNumero1RoundToInfiniteDecimals", "Numero1", "-2,46", "Numero1", "-2,47")>
+    <InlineData("BtnNumero2RoundToInfiniteDecimals", "Numero2", "-2,46", "Numero2", "-2,47")>
+    <InlineData("RoundToIncrementDecimalsNumber3", "Numero3", "-2,46", "Numero3", "-2,47")>
     <InlineData("MenuResultadoTruncatePeriodicNumber", "Resultado", "0,33333333", "Resultado", "0,333")>
     <InlineData("MenuNumber2ConvertToInteger", "Numero2", "-12,75", "Numero2", "-12")>
     <InlineData("MenuNumber3ImportNumber1", "Numero1", "42", "Numero3", "42")>
@@ -141,8 +153,11 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ResultIsCopiedAndPastedThroughTheClipboard()
+        Dim Clic = Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(V.Ventana.PictureBox3, {EventArgs.Empty})
+        V.Ventana.Resultado.Text = ""
+        Clic()
         V.Ventana.Resultado.Text = "123,45"
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(V.Ventana.PictureBox3, {EventArgs.Empty})
+        Clic()
         V.Ventana.Numero1.Text = ""
         V.Ventana.BtnPasteNumero1.PerformClick()
         Assert.Equal("123,45", V.Ventana.Numero1.Text)
