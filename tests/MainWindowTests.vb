@@ -48,6 +48,7 @@ Public Class MainWindowTests
     <InlineData("BtnSenoPelleno", "30", "", "", "0,66666666666666666666666666666666", "0,66666666666666666666666666666666 = SIN 30")>
     <InlineData("BtnSecante", "0", "", "", "1", "1 = SEC 0")>
     <InlineData("BtnSecante", "300", "", "", "2,134374745", "2,134374745 = SEC 300")>
+    <InlineData("BtnSecante", "270", "", "", "0", "0 = SEC 270")>
     <InlineData("BtnCosecante", "90", "", "", "1", "1 = COSEC 90")>
     <InlineData("BtnCotangente", "30", "", "", "1", "1 = COTAN 30")>
     <InlineData("BtnLogaritmo", "81", "3", "", "4", "4 = 81 LOG 3")>
