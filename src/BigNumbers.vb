@@ -54,10 +54,10 @@ Module BigNumbers
     Private Const HexQuince As String = "F"
 
     ''' <summary>
-    ''' 64 - 16 = 48, the iteration count passed for the squarings in the trigonometric functions.
+    ''' 48, the iteration count passed for the squarings in the trigonometric functions.
     ''' </summary>
-    Private Const CuatroOcho As Integer = 64 - 16
-    Private Const CincoSiete As Integer = 64 - 7
+    Private Const CuatroOcho As Integer = 48
+    Private Const CincoSiete As Integer = 57
 
     ''' <summary>
     ''' These constants use the comma as decimal separator, like every number string in this module.
@@ -359,8 +359,8 @@ Module BigNumbers
             FactorialNumber = GetIntegerPartNumber(Num1)
             Dim StringFraction As String = PellenoStrings.StringsRight(Num1)
             Dim InferiorNumber As String = PellenoCalculator.FactorialSumasEnteras(FactorialNumber, Reiterations, NumberDecimals)
-            Dim Superinforenumber As String = PellenoCalculator.FactorialSumasEnteras(Sumar(FactorialNumber, StringUno), Reiterations, NumberDecimals)
-            Dim ResultSum As String = Restar(Superinforenumber, InferiorNumber)
+            Dim SuperiorNumber As String = PellenoCalculator.FactorialSumasEnteras(Sumar(FactorialNumber, StringUno), Reiterations, NumberDecimals)
+            Dim ResultSum As String = Restar(SuperiorNumber, InferiorNumber)
             Dim StringNumber = PellenoStrings.StringsToCerosToRight(StringUno, Len(StringFraction) + 1)
             Dim ResultDiv = Divide(ResultSum, StringNumber, Reiterations)
             Resultado = Sumar(InferiorNumber, Multiplicar(ResultDiv, StringFraction))
@@ -481,8 +481,8 @@ Module BigNumbers
         If IsEqualNumber(Angulo, StringCero) Then
             Resultado = StringUno
         ElseIf IsMayor(Angulo, StringCero) And IsMayor("46", Angulo) Then
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -492,8 +492,8 @@ Module BigNumbers
         ElseIf IsEqualNumber(Angulo, "90") Then
             Return StringCero
         ElseIf IsMayor(Angulo, "45") And IsMayor("90", Angulo) Then
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -506,9 +506,9 @@ Module BigNumbers
             Resultado = StringGuion & Divide(RaizTotal, Divisor, Reiterations)
         ElseIf IsMayor(Angulo, "90") And IsMayor("135", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar(Angulo, "135") : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -519,9 +519,9 @@ Module BigNumbers
             Resultado = StringGuion & StringUno
         ElseIf IsMayor(Angulo, "135") And IsMayor("180", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("180", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -537,9 +537,9 @@ Module BigNumbers
             Resultado = StringUno
         ElseIf IsMayor(Angulo, "315") And IsMayor("360", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("360", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -550,9 +550,9 @@ Module BigNumbers
             Resultado = StringCero
         ElseIf IsMayor(Angulo, "270") And IsMayor("315", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar(Angulo, "315") : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -561,9 +561,9 @@ Module BigNumbers
             Resultado = ResultSum
         ElseIf IsMayor(Angulo, "225") And IsMayor("270", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("270", Angulo) : Angulo = Restar("90", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -572,9 +572,9 @@ Module BigNumbers
             Resultado = StringGuion & ResultSum
         ElseIf IsMayor(Angulo, "180") And IsMayor("226", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("225", Angulo) : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -610,8 +610,8 @@ Module BigNumbers
             Dim Resultado2 As String
             If IsMayor(Angulo, StringCero) And IsMayor("45", Angulo) Then
                 ' Cateto1 is the square root of a square, so it is about x · sqrt(200) / 11,25.
-                Dim DivisonPoP As String = Divide(RaizSuma, "11,25", 32)
-                Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(RaizSuma, "11,25", 32)
+                Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
                 Cuadrado1 = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
                 Cateto1 = RaizY(Cuadrado1, StringDos, Reiterations + Dos, MaxLengthDecimals)
             End If
@@ -619,9 +619,9 @@ Module BigNumbers
             ' this gives 60.
             Angulo = Sumar(Angulo, "90")
             If IsMayor(Angulo, "90") And IsMayor("135", Angulo) Then
-                Dim DivisonPoP As String = Divide(RaizSuma, "11,25", 32)
+                Dim FactorPorGrado As String = Divide(RaizSuma, "11,25", 32)
                 Angulo = Restar(Angulo, "135") : Angulo = Restar("45", Angulo)
-                Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+                Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
                 Cuadrado2 = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
                 Cateto2 = RaizY(Cuadrado2, StringDos, Reiterations + Dos, MaxLengthDecimals)
             End If
@@ -656,8 +656,8 @@ Module BigNumbers
         If IsEqualNumber(Angulo, StringCero) Then
             Resultado = StringUno
         ElseIf IsMayor(Angulo, StringCero) And IsMayor("46", Angulo) Then
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -669,8 +669,8 @@ Module BigNumbers
         ElseIf IsEqualNumber(Angulo, "90") Then
             Return StringCero
         ElseIf IsMayor(Angulo, "45") And IsMayor("90", Angulo) Then
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -686,9 +686,9 @@ Module BigNumbers
             Resultado = StringGuion & Resultado2
         ElseIf IsMayor(Angulo, "90") And IsMayor("135", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar(Angulo, "135") : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -701,9 +701,9 @@ Module BigNumbers
             Resultado = StringGuion & StringUno
         ElseIf IsMayor(Angulo, "135") And IsMayor("180", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("180", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -722,9 +722,9 @@ Module BigNumbers
             Resultado = StringUno
         ElseIf IsMayor(Angulo, "315") And IsMayor("360", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             Angulo = Restar("360", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -737,10 +737,10 @@ Module BigNumbers
             Resultado = StringCero
         ElseIf IsMayor(Angulo, "270") And IsMayor("315", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             ' 300 maps to 45 - (300 - 315) = 60.
             Angulo = Restar(Angulo, "315") : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -751,10 +751,10 @@ Module BigNumbers
             Resultado = Resultado2
         ElseIf IsMayor(Angulo, "225") And IsMayor("270", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             ' 250 maps to 90 - (270 - 250) = 70.
             Angulo = Restar("270", Angulo) : Angulo = Restar("90", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -765,10 +765,10 @@ Module BigNumbers
             Resultado = StringGuion & Resultado2
         ElseIf IsMayor(Angulo, "180") And IsMayor("226", Angulo) Then
             'PI - Angulo -- Resultado del Sin
-            Dim DivisonPoP As String = Divide(RaizSuma, "45", 32)
+            Dim FactorPorGrado As String = Divide(RaizSuma, "45", 32)
             ' The bound of 226 lets 225 fall here; 200 maps to 45 - (225 - 200) = 20.
             Angulo = Restar("225", Angulo) : Angulo = Restar("45", Angulo)
-            Dim Multiply2 As String = Multiplicar(Angulo, DivisonPoP)
+            Dim Multiply2 As String = Multiplicar(Angulo, FactorPorGrado)
             Cuadrado = ElevarPotencia(Multiply2, StringDos, CuatroOcho, Ocho)
             RaizCuadrado = RaizY(Cuadrado, StringDos, Reiterations, MaxLengthDecimals)
             Suma = Sumar(Ciento, Cuadrado)
@@ -814,8 +814,8 @@ Module BigNumbers
             ' Each range scales the angle to n = x / 60, x / 45 or x / 30 and returns n / sqrt(n²
             ' + 1); for 15 degrees n is 0,25 and the result is about 0,2425.
             If IsMayor(Angulo, StringCero) And IsMayor("30", Angulo) Then
-                Dim DivisonPoP As String = Divide(StringUno, "60", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "60", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Num4 = ElevarPotencia(Num2, StringDos, Reiterations + Cuatro, MaxLengthDecimals)
                 Ciento = Sumar(Num4, Cen2)
                 Num3 = RaizY(Ciento, StringDos, Reiterations + Ocho, MaxLengthDecimals)
@@ -829,8 +829,8 @@ Module BigNumbers
                 Seno = Divide(Num2, Angulo45Deg, Reiterations + Ocho)
             End If
             If IsMayor(Angulo, "30") And IsMayor("45", Angulo) Then
-                Dim DivisonPoP As String = Divide(StringUno, "45", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "45", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Num4 = ElevarPotencia(Num2, StringDos, Reiterations + Cuatro, MaxLengthDecimals)
                 Ciento = Sumar(Num4, Cen2)
                 Num3 = RaizY(Ciento, StringDos, Reiterations + Ocho, MaxLengthDecimals)
@@ -842,8 +842,8 @@ Module BigNumbers
                 Seno = Divide(Num1, Num3, Reiterations + Ocho)
             End If
             If IsMayor(Angulo, "45") And IsMayor("60", Angulo) Then
-                Dim DivisonPoP As String = Divide(StringUno, "30", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "30", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Num4 = ElevarPotencia(Num2, StringDos, Reiterations + Cuatro, MaxLengthDecimals)
                 Ciento = Sumar(Num4, Cen2)
                 Num3 = RaizY(Ciento, StringDos, Reiterations + Ocho, MaxLengthDecimals)
@@ -854,8 +854,8 @@ Module BigNumbers
                 Seno = StringUno
             End If
             If IsMayor(Angulo, "60") And IsMayor("90", Angulo) Then
-                Dim DivisonPoP As String = Divide(StringUno, "30", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "30", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Num4 = ElevarPotencia(Num2, StringDos, Reiterations + Cuatro, MaxLengthDecimals)
                 Ciento = Sumar(Num4, Cen2)
                 Num3 = RaizY(Ciento, StringDos, Reiterations + Ocho, MaxLengthDecimals)
@@ -983,8 +983,8 @@ Module BigNumbers
             End If
             If IsMayor(Angulo, StringCero) And IsMayor("30", Angulo) Then
                 ' Num1 is still "1" here, so the result is x / 60; 15 degrees gives 0,25.
-                Dim DivisonPoP As String = Divide(StringUno, "60", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "60", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Seno = Divide(Num2, Num1, Reiterations * Dos)
             End If
             If IsEqualNumber(Angulo, "45") Then
@@ -992,8 +992,8 @@ Module BigNumbers
             End If
             If IsMayor(Angulo, "30") And IsMayor("45", Angulo) Then
                 ' Same as the band below 30, with x / 45.
-                Dim DivisonPoP As String = Divide(StringUno, "45", Reiterations)
-                Num2 = Multiplicar(Angulo, DivisonPoP)
+                Dim FactorPorGrado As String = Divide(StringUno, "45", Reiterations)
+                Num2 = Multiplicar(Angulo, FactorPorGrado)
                 Seno = Divide(Num2, Num1, Reiterations * Dos)
             End If
             If IsEqualNumber(Angulo, "60") Then
@@ -1092,8 +1092,8 @@ Module BigNumbers
             Dim StringNumber As String = PellenoStrings.StringsRight(NumStr)
             Dim IntegerNumber As String = GetIntegerPartNumber(NumStr)
             Dim InferiorNumber As String = PellenoCalculator.Factorial(IntegerNumber)
-            Dim Superinforenumber As String = PellenoCalculator.Factorial(Sumar(StringUno, IntegerNumber))
-            Dim ResultSum As String = Restar(Superinforenumber, InferiorNumber)
+            Dim SuperiorNumber As String = PellenoCalculator.Factorial(Sumar(StringUno, IntegerNumber))
+            Dim ResultSum As String = Restar(SuperiorNumber, InferiorNumber)
             Dim StringNumber2 = PellenoStrings.StringsToCerosToRight(StringUno, Len(StringNumber) + 1)
             Dim ResultDiv = Divide(ResultSum, StringNumber2, Reiterations)
             If PellenoCalculator.IsIrracional(ResultDiv) Then
@@ -1206,7 +1206,6 @@ Module BigNumbers
         Else
             Resultado = IsIrracional(Right(Num1, Len(Num1) - 1))
         End If
-        Resultado = Resultado
         Return Resultado
     End Function
     ''' <summary>
@@ -1218,14 +1217,14 @@ Module BigNumbers
         Dim Resultado As Boolean = False
         If IsEqualCero(Num1) Then Return Resultado
         If Not IsReal(Num1) Then Return Resultado
-        On Error Resume Next : Dim Newvar As Boolean = vbNullString
+        On Error Resume Next : Dim Periodico As Boolean = False
         If Not Len(PellenoStrings.StringsRight(Num1)) <= 4 Then
             Dim DiviDecimal As Integer = Len(PellenoStrings.StringsRight(Num1)) \ Dos : For ActDec As Integer = DiviDecimal To 2 Step -1
-                Newvar = PellenoCalculator.IsPeriodicDecimals(PellenoStrings.StringsRight(Num1), PellenoStrings.StringsRight(Right(Num1, ActDec)))
-                If Newvar Then Exit For
+                Periodico = PellenoCalculator.IsPeriodicDecimals(PellenoStrings.StringsRight(Num1), PellenoStrings.StringsRight(Right(Num1, ActDec)))
+                If Periodico Then Exit For
             Next
         End If
-        Resultado = Newvar
+        Resultado = Periodico
         Return Resultado
     End Function
     ''' <summary>
@@ -1276,7 +1275,7 @@ Module BigNumbers
         ' Compares the lengths of the integer parts; for 12345 over 12 it is 5 - 2 = 3, which
         ' takes the first branch.
         Dim DecimalQuantityDes As Integer = Len(PellenoStrings.StringsLeft(Num1)) - Len(PellenoStrings.StringsLeft(Num2))
-        If DecimalQuantityDes > Cuatro - 1 Then
+        If DecimalQuantityDes > Tres Then
             'Division Internar y Externa
             'Para Aumentar la Precision
             ResultadoCero = Dividir(Num1, Num2, Reiterations)
@@ -1886,11 +1885,8 @@ Module BigNumbers
         If Not IsNegativeAndNumber(Num3) Then
             If Not IsNumber(Num3) Then Return Nothing
         End If
-        Dim NumberA As String = Num1
-        Dim NumberB As String = Num2
-        Dim NumberC As String = Num3
         'F1 = A(Parte Entera) * B + C( parte Racional )
-        Return Sumar(Multiplicar(GetIntegerPartNumber(NumberA), NumberB), NumberC)
+        Return Sumar(Multiplicar(GetIntegerPartNumber(Num1), Num2), Num3)
     End Function
     'Funcion que Permite la Division de 2 numeros de cualquier tipo 'Ok
     Public Function Dividir(ByVal Num1 As String, ByVal Num2 As String, Optional ByVal ReIterations As Integer = 2) As String

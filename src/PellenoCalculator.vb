@@ -584,17 +584,17 @@ Module PellenoCalculator
         Dim TempDecimalsComprob As String = NumDecimalsInteger
         Dim TempDecimalsEval As String = Nothing
         Dim NumRestoOperation As Integer = Uno
-        Dim numeroblabla As Integer = Cero
+        Dim NumMatchedBlocks As Integer = Cero
         For i = Uno To Len(TempDecimalsComprob)
             If Len(TempDecimalsComprob) >= Len(FrasePeriodic) Then
                 TempDecimalsEval = Right(TempDecimalsComprob, Len(FrasePeriodic))
                 If TempDecimalsEval = FrasePeriodic Then
                     NumRestoOperation = Uno
-                    If numeroblabla >= Uno Then
+                    If NumMatchedBlocks >= Uno Then
                         Result = True
                         Exit For
                     End If
-                    numeroblabla += Uno
+                    NumMatchedBlocks += Uno
                     NumRestoOperation = Len(FrasePeriodic) - Uno
                     TempDecimalsComprob = Left(NumDecimalsInteger, Len(NumDecimalsInteger) - (i + NumRestoOperation))
                 Else
@@ -655,10 +655,10 @@ Module PellenoCalculator
         If IsIrracional(Num1) = Nothing Then
         Else
             Dim StringTemporal As String = StringsRight(Num1)
-            If Len(StringTemporal) < Cinco + Tres Then
+            If Len(StringTemporal) < Ocho Then
             Else
                 Dim NumConversions As Integer = Nothing
-                Dim NumMover As Integer = 4 - 1
+                Dim NumMover As Integer = Tres
                 Dim SearchString As String = Nothing
 
                 For NumConversions = 1 To Len(StringTemporal) / 2
@@ -993,7 +993,6 @@ Module PellenoCalculator
                         End If
                     Else
                         If IsMayor(Microsoft.VisualBasic.Strings.Len(StringIterations), StringCero) Then
-                            NumAnterior = NumAnterior
                             StringNumKiler8 = StringCero & StringCero
                         Else
                             NumAnterior = StringIterations
@@ -2189,8 +2188,7 @@ Module PellenoCalculator
     ''' Removes every "." so formatted text can be parsed again.
     ''' </summary>
     Public Function FormatNumberHiddenMiles(ByVal Num1 As String) As String
-        Dim Result1 As String = Microsoft.VisualBasic.Strings.Replace(Num1, StringPunto, Nothing)
-        Return Result1
+        Return Microsoft.VisualBasic.Strings.Replace(Num1, StringPunto, Nothing)
     End Function
 
     ''' <summary>
@@ -3098,8 +3096,7 @@ Module PellenoCalculator
         Dim NumMul As String = "0"
         'Sumamos Resultados Parciales
         For j = 1 To NumLength2
-            Dim TempVar As String = NumMul
-            NumMul = SumaIntegers(aResult(j - 1), TempVar)
+            NumMul = SumaIntegers(aResult(j - 1), NumMul)
         Next
         Return NumMul
 

@@ -27,17 +27,14 @@ Module PellenoModule
     End Function
 
     Public Function ConstPIBy72Parts() As Double
-        Static n As Integer = 33
-        ' Evaluates to 0.96 * 33 / 10 = 3.168; n is never reassigned, so every call returns the
-        ' same value.
-        Return (0.96 * n) / 10
+        ' Evaluates to 0.96 * 33 / 10 = 3.168.
+        Return (0.96 * 33) / 10
     End Function
     ''' <summary>
     ''' El cociente 22 / 7, obtenido de (20 / 21) * 33 / 10
     ''' </summary>
     Public Function ConstPIBy60Parts() As Double
-        Static n As Integer = 33
-        Return (0.9523809523809523 * n) / 10
+        Return (0.9523809523809523 * 33) / 10
     End Function
 
 #End Region

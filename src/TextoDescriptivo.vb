@@ -1,7 +1,3 @@
-Imports Extensions
-Imports SharedCYRPT
-Imports System.Drawing.Printing
-
 Partial Public Class TextoDescriptivo
     Inherits System.Windows.Forms.Form
 
