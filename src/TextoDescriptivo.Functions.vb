@@ -551,16 +551,12 @@ Partial Public Class TextoDescriptivo
 
     Private Sub MilesPointViewNumber3_Click(sender As Object, e As EventArgs) Handles MilesPointViewNumber3.Click
         On Error Resume Next
-        Dim Num3 As String = FormatNumberViewMiles(Numero3.Text)
-
-        Numero3.Text = Num3
+        Numero3.Text = FormatNumberViewMiles(Numero3.Text)
     End Sub
 
     Private Sub MilesPointHiddenNumber3_Click(sender As Object, e As EventArgs) Handles MilesPointHiddenNumber3.Click
         On Error Resume Next
-        Dim Num3 As String = FormatNumberHiddenMiles(Numero3.Text)
-
-        Numero3.Text = Num3
+        Numero3.Text = FormatNumberHiddenMiles(Numero3.Text)
     End Sub
 
     Private Sub RoundToIntegerNumber3_Click(sender As Object, e As EventArgs) Handles RoundToIntegerNumber3.Click
@@ -570,8 +566,7 @@ Partial Public Class TextoDescriptivo
         End If
         ' Unlike the other rounding handlers, this one does not check that the text is a number.
         ' Any non-empty text is passed on.
-        Dim Num3 As String = RoundNumberToInteger(Numero3.Text)
-        Numero3.Text = Num3
+        Numero3.Text = RoundNumberToInteger(Numero3.Text)
     End Sub
 
     Private Sub RoundToIncrementDecimalsNumber3_Click(sender As Object, e As EventArgs) Handles RoundToIncrementDecimalsNumber3.Click

@@ -314,10 +314,7 @@ Partial Public Class TextoDescriptivo
     End Sub
     Private Sub MilesPointViewFirstNumber_Click(sender As Object, e As EventArgs) Handles MilesPointViewFirstNumber.Click
         On Error Resume Next
-        ' This local name hides the Windows Forms Clipboard class inside this method. It only
-        ' holds the field text; the system clipboard is not read.
-        Dim Clipboard As String = Numero1.Text
-        Numero1.Text = BigNumbers.FormatNumberViewMiles(Clipboard)
+        Numero1.Text = BigNumbers.FormatNumberViewMiles(Numero1.Text)
     End Sub
 
     Private Sub FirstNumberToolStripMenu_Click(sender As Object, e As EventArgs) Handles FirstNumberToolStripMenu.Click
@@ -330,32 +327,27 @@ Partial Public Class TextoDescriptivo
     ''' </summary>
     Private Sub MilesPointHiddenFirstNumber_Click(sender As Object, e As EventArgs) Handles MilesPointHiddenFirstNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Numero1.Text
-        Numero1.Text = BigNumbers.FormatNumberHiddenMiles(Clipboard)
+        Numero1.Text = BigNumbers.FormatNumberHiddenMiles(Numero1.Text)
     End Sub
 
     Private Sub MilesPointViewOperatorNumber_Click(sender As Object, e As EventArgs) Handles MilesPointViewOperatorNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Numero2.Text
-        Numero2.Text = BigNumbers.FormatNumberViewMiles(Clipboard)
+        Numero2.Text = BigNumbers.FormatNumberViewMiles(Numero2.Text)
     End Sub
 
     Private Sub MilesPointHiddenOperatorNumber_Click(sender As Object, e As EventArgs) Handles MilesPointHiddenOperatorNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Numero2.Text
-        Numero2.Text = BigNumbers.FormatNumberHiddenMiles(Clipboard)
+        Numero2.Text = BigNumbers.FormatNumberHiddenMiles(Numero2.Text)
     End Sub
 
     Private Sub MilesPointViewResultNumber_Click(sender As Object, e As EventArgs) Handles MilesPointViewResultNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Resultado.Text
-        Resultado.Text = BigNumbers.FormatNumberViewMiles(Clipboard)
+        Resultado.Text = BigNumbers.FormatNumberViewMiles(Resultado.Text)
     End Sub
 
     Private Sub MilesPointHiddenResultNumber_Click(sender As Object, e As EventArgs) Handles MilesPointHiddenResultNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Resultado.Text
-        Resultado.Text = BigNumbers.FormatNumberHiddenMiles(Clipboard)
+        Resultado.Text = BigNumbers.FormatNumberHiddenMiles(Resultado.Text)
     End Sub
 
     Private Sub Label6_Click(sender As Object, e As EventArgs) Handles Label6.Click
@@ -369,16 +361,16 @@ Partial Public Class TextoDescriptivo
     Private Sub BtnViewTextList_Click(sender As Object, e As EventArgs) Handles BtnViewTextList.Click
         On Error Resume Next
 
-        Dim Vari As String = Nothing
+        Dim Historial As String = Nothing
         Dim Valor As Integer = 0
         ' Each history item is followed by a blank line. An empty history opens no window.
         If Listado.Items.Count > 0 Then
             For Valor = 0 To Listado.Items.Count - 1
-                Vari = Vari & Listado.Items(Valor) & vbCrLf & vbCrLf
+                Historial = Historial & Listado.Items(Valor) & vbCrLf & vbCrLf
             Next
-            Dim TextoDescriptivo As New FormTexto
-            TextoDescriptivo.Text = "Historial in Text Plain For Reading and Coping"
-            TextoDescriptivo.ShowMeTextView(Vari)
+            Dim VentanaTexto As New FormTexto
+            VentanaTexto.Text = "Historial in Text Plain For Reading and Coping"
+            VentanaTexto.ShowMeTextView(Historial)
         End If
     End Sub
 
@@ -440,18 +432,18 @@ Partial Public Class TextoDescriptivo
     Private Sub BtnVerTextoenHTML_Click(sender As Object, e As EventArgs) Handles BtnVerTextoenHTML.Click
         On Error Resume Next
 
-        Dim Vari As String = "<ul style=" & Chr(34) & "list-style-type: circle; background-color: gray; color: white;" & Chr(34) & " >" & vbCrLf
+        Dim Historial As String = "<ul style=" & Chr(34) & "list-style-type: circle; background-color: gray; color: white;" & Chr(34) & " >" & vbCrLf
         Dim Valor As Integer = 0
         ' The items are wrapped in one list element. As with the plain-text view, an empty history
         ' opens nothing.
         If Listado.Items.Count > 0 Then
             For Valor = 0 To Listado.Items.Count - 1
-                Vari = Vari & "<li>" & Listado.Items(Valor) & "</li>" & vbCrLf
+                Historial = Historial & "<li>" & Listado.Items(Valor) & "</li>" & vbCrLf
             Next
-            Vari = Vari & "</ul>" & vbCrLf
-            Dim TextoDescriptivo As New FormTexto
-            TextoDescriptivo.Text = "Historial in Text HTML For Reading and Coping"
-            TextoDescriptivo.ShowMeTextView(Vari)
+            Historial = Historial & "</ul>" & vbCrLf
+            Dim VentanaTexto As New FormTexto
+            VentanaTexto.Text = "Historial in Text HTML For Reading and Coping"
+            VentanaTexto.ShowMeTextView(Historial)
         End If
     End Sub
 
@@ -516,33 +508,33 @@ Partial Public Class TextoDescriptivo
 
     Private Sub MenuResultadoTruncatePeriodicNumber_Click(sender As Object, e As EventArgs) Handles MenuResultadoTruncatePeriodicNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Resultado.Text
+        Dim Numero As String = Resultado.Text
         ' Only values that IsPeriodic accepts are changed and logged. Any other value is left as
         ' it is, without a message.
-        If BigNumbers.IsPeriodic(Clipboard) Then
-            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Clipboard)
+        If BigNumbers.IsPeriodic(Numero) Then
+            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Numero)
             Resultado.Text = Nuevo
-            Listado.Items.Add(Nuevo & " Periodic = " & Clipboard)
+            Listado.Items.Add(Nuevo & " Periodic = " & Numero)
         End If
     End Sub
 
     Private Sub MenuNumero1TruncatePeriodicNumber_Click(sender As Object, e As EventArgs) Handles MenuNumero1TruncatePeriodicNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Numero1.Text
-        If BigNumbers.IsPeriodic(Clipboard) Then
-            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Clipboard)
+        Dim Numero As String = Numero1.Text
+        If BigNumbers.IsPeriodic(Numero) Then
+            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Numero)
             Numero1.Text = Nuevo
-            Listado.Items.Add(Nuevo & " = Periodic " & Clipboard)
+            Listado.Items.Add(Nuevo & " = Periodic " & Numero)
         End If
     End Sub
 
     Private Sub MenuNumero2TruncatePeriodicNumber_Click(sender As Object, e As EventArgs) Handles MenuNumero2TruncatePeriodicNumber.Click
         On Error Resume Next
-        Dim Clipboard As String = Numero2.Text
-        If BigNumbers.IsPeriodic(Clipboard) Then
-            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Clipboard)
+        Dim Numero As String = Numero2.Text
+        If BigNumbers.IsPeriodic(Numero) Then
+            Dim Nuevo As String = BigNumbers.DeletePeriodicNumber(Numero)
             Numero2.Text = Nuevo
-            Listado.Items.Add(Nuevo & " = Periodic " & Clipboard)
+            Listado.Items.Add(Nuevo & " = Periodic " & Numero)
         End If
     End Sub
 
