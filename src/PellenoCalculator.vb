@@ -414,7 +414,7 @@ Module PellenoCalculator
                     Return Result
                 End If
             Case BigNumbers.LogaritmNumBase.NumBaseConstantE
-                NumBase = "2,71828182845904523536028747135266249775724709369995958"
+                NumBase = BigNumbers.ConstanteE
                 If BigNumbers.IsEqualNumber(NumBase, NumLog) = True Then
                     Result = StringUno
                     Return Result

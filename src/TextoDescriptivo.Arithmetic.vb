@@ -5,14 +5,14 @@ Partial Public Class TextoDescriptivo
         InitializeComponent()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub TextoDescriptivo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "Pelleno Power Calculator " + Application.ProductVersion + " - Autor: Pelleno Brarilin Evterel"
 
-        Dim FM As New FormPresentacion()
+        Dim Presentacion As New FormPresentacion()
 
         BaseNumList.Text = "NumBaseNumber2"
-        FM.ActivateAutoHide()
-        FM.Close()
+        Presentacion.ActivateAutoHide()
+        Presentacion.Close()
     End Sub
 
     Private Sub Sumar_Click(sender As Object, e As EventArgs) Handles Sumar.Click
@@ -227,7 +227,7 @@ Partial Public Class TextoDescriptivo
 
         ' Restores the default decimal count and an 8 in LongitudEnDecimales.
         MaxLenghtDecimals.Text = CStr(Treintaidos)
-        LongitudEnDecimales.Text = CStr(8)
+        LongitudEnDecimales.Text = "8"
 
         Resultado.Text = Nothing
         Numero1.Focus()
@@ -353,7 +353,7 @@ Partial Public Class TextoDescriptivo
         ' Only the integer part of the exponent is measured, without its sign. 99999 passes,
         ' 123456 is refused.
         If Len(BigNumbers.GetIntegerPartNumber(ExponenteNumero2)) > 5 Then
-            MsgBox("Error Desbording, Max Lenght Digits Integer Part Number 2 = 6" + vbCrLf + "Max Number < " + CStr(99999), MsgBoxStyle.Exclamation, "Error Desbording")
+            MsgBox("Error Desbording, Max Lenght Digits Integer Part Number 2 = 6" + vbCrLf + "Max Number < 99999", MsgBoxStyle.Exclamation, "Error Desbording")
             Exit Sub
         End If
 
@@ -437,15 +437,15 @@ Partial Public Class TextoDescriptivo
 
         ' The main form is hidden while the progress form is shown.
         Me.Visible = False
-        Dim FP As New FormPresentacion
-        FP.ActivateForProgress("Creating Number PI In " + M + " Cases Precision")
+        Dim Presentacion As New FormPresentacion
+        Presentacion.ActivateForProgress("Creating Number PI In " + M + " Cases Precision")
         ' DoEvents lets the progress form paint before GetPIValue blocks the UI thread.
         Application.DoEvents()
 
         Numero1.Text = BigNumbers.GetPIValue(CInt(M), 36)
         ' With Resume Next, these lines still run when GetPIValue raises an error, so the progress
         ' form closes and the main form reappears.
-        FP.Close()
+        Presentacion.Close()
         Me.Visible = True
 
     End Sub
@@ -459,23 +459,23 @@ Partial Public Class TextoDescriptivo
         If BigNumbers.IsIntegerNumber(M) = False Then Exit Sub
 
         Me.Visible = False
-        Dim FP As New FormPresentacion
-        FP.ActivateForProgress("Creating Number PI In " + M + " Cases Precision")
+        Dim Presentacion As New FormPresentacion
+        Presentacion.ActivateForProgress("Creating Number PI In " + M + " Cases Precision")
         Application.DoEvents()
 
         Numero2.Text = BigNumbers.GetPIValue(CInt(M), 36)
-        FP.Close()
+        Presentacion.Close()
         Me.Visible = True
 
     End Sub
 
     Private Sub ButtonPI2_Click(sender As Object, e As EventArgs) Handles ButtonPI2.Click
         ' Pi to 50 decimals, with a comma as the decimal separator.
-        Numero2.Text = "3,14159265358979323846264338327950288419716939937510"
+        Numero2.Text = BigNumbers.ConstantePI
     End Sub
 
     Private Sub ButtonPI1_Click(sender As Object, e As EventArgs)
-        Numero1.Text = "3,14159265358979323846264338327950288419716939937510"
+        Numero1.Text = BigNumbers.ConstantePI
     End Sub
 
 End Class

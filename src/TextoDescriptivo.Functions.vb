@@ -433,7 +433,7 @@ Partial Public Class TextoDescriptivo
         On Error Resume Next
         ' Like every constant inserted by this form, the value uses a comma as the decimal
         ' separator.
-        Numero1.Text = "3,14159265358979323846264338327950288419716939937510"
+        Numero1.Text = BigNumbers.ConstantePI
     End Sub
 
     Private Sub BtnResultadoRoundToInfiniteDecimals_Click(sender As Object, e As EventArgs) Handles BtnResultadoRoundToInfiniteDecimals.Click
@@ -509,7 +509,7 @@ Partial Public Class TextoDescriptivo
 
     Private Sub BtnNumero2ConstantPI_Click(sender As Object, e As EventArgs) Handles BtnNumero2ConstantPI.Click
         On Error Resume Next
-        Numero2.Text = "3,14159265358979323846264338327950288419716939937510"
+        Numero2.Text = BigNumbers.ConstantePI
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -613,22 +613,22 @@ Partial Public Class TextoDescriptivo
 
     Private Sub ConstantENumber1_Click(sender As Object, e As EventArgs) Handles ConstantENumber1.Click
         On Error Resume Next
-        Numero1.Text = "2,71828182845904523536028747135266249775724709369995958"
+        Numero1.Text = BigNumbers.ConstanteE
     End Sub
 
     Private Sub ConstantENumber2_Click(sender As Object, e As EventArgs) Handles ConstantENumber2.Click
         On Error Resume Next
-        Numero2.Text = "2,71828182845904523536028747135266249775724709369995958"
+        Numero2.Text = BigNumbers.ConstanteE
     End Sub
 
     Private Sub ConstantAureaNumber1_Click(sender As Object, e As EventArgs) Handles ConstantAureaNumber1.Click
         On Error Resume Next
-        Numero1.Text = "1,61803398874989484820458683436563811772030917980576286213544862270526046"
+        Numero1.Text = BigNumbers.ConstanteAurea
     End Sub
 
     Private Sub ConstantAureaNumber2_Click(sender As Object, e As EventArgs) Handles ConstantAureaNumber2.Click
         On Error Resume Next
-        Numero2.Text = "1,61803398874989484820458683436563811772030917980576286213544862270526046"
+        Numero2.Text = BigNumbers.ConstanteAurea
     End Sub
 
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
